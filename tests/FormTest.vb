@@ -41,6 +41,23 @@ Public MustInherit Class FormTest
     End Function
 
     ''' <summary>
+    ''' Loads people.csv (Name, Amount) as the source, maps Name, Amount ticked and the action Upper,
+    ''' and names people.map as the map file.
+    ''' </summary>
+    Friend Function ArrangeMap() As String
+        Accept(Form.OpenFileDialogSource, WriteFile("people.csv", "Name,Amount" & vbLf & "Ann,10" & vbLf & "Bob,20" & vbLf))
+        For Each Index As Integer In {0, 1}
+            Form.lstSourceNames.SelectedIndex = Index
+            Form.cmdAdd.PerformClick()
+        Next
+        Form.lstDestOrder.SetItemChecked(1, True)
+        Form.cboActions.SelectedIndex = 1
+        Form.cmdAddAction.PerformClick()
+        Form.txtMapFileName.Text = IO.Path.Combine(Folder, "people.map")
+        Return Form.txtMapFileName.Text
+    End Function
+
+    ''' <summary>
     ''' As the KFI Options tab stands when the program is started with /Attache true: the tab shown
     ''' and the screens loaded from AppLocation by the program's own LoadKFIScreens.
     ''' </summary>
