@@ -101,7 +101,7 @@ End Structure
 		End With
 		
 	End Sub
-	Private Sub cmdChooseMap_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdChooseMap.Click
+	Private Sub cmdChooseMap_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdChooseMap.Click, OpenACSVMapFileToolStripMenuItem.Click
 		With SaveFileDialogMap
 			.FileName = txtMapFileName.Text()
 			.Title = "Choose Map filename"
@@ -109,7 +109,7 @@ End Structure
 			.ShowDialog()
 		End With
 	End Sub
-	Private Sub cmdMake_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdMake.Click
+	Private Sub cmdMake_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdMake.Click, SaveThisCSVMapFileToolStripMenuItem.Click
 		Dim MapFile As System.IO.StreamWriter
 		Dim i As Short
 		Dim intComma As Short
@@ -463,6 +463,7 @@ End Structure
     Private Sub SaveFileDialogMap_FileOk(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles SaveFileDialogMap.FileOk
         If IO.File.Exists(SaveFileDialogMap.FileName) Then
             txtMapFileName.Text = SaveFileDialogMap.FileName
+            My.Settings.MapFolder = IO.Path.GetDirectoryName((SaveFileDialogMap.FileName))
             If MsgBox("Do you want to load the mapping from this file ? ", MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
                 Call BuildMap()
             End If
@@ -471,6 +472,7 @@ End Structure
 
     Private Sub SaveFileDialogDest_FileOk(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles SaveFileDialogDest.FileOk
         txtDestFilename.Text = SaveFileDialogDest.FileName
+        My.Settings.DestFolder = IO.Path.GetDirectoryName((SaveFileDialogDest.FileName))
     End Sub
 
     Private Sub OpenFileDialogSource_FileOk(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles OpenFileDialogSource.FileOk
@@ -490,6 +492,10 @@ End Structure
             My.Settings.OptionsFolder = IO.Path.GetDirectoryName((OpenFileDialogOptions.FileName))
         End If
     End Sub
+    Private Sub ExitToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExitToolStripMenuItem.Click
+        Me.Close()
+    End Sub
+
     Private Sub btnChooseKFIPath_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnChooseKFIPath.Click
         If My.Computer.FileSystem.DirectoryExists(txtKFIMakerLoc.Text) Then
             FolderBrowserDialog1.SelectedPath = txtKFIMakerLoc.Text
