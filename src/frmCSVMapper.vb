@@ -141,7 +141,7 @@ End Structure
 			MapFile.Close()
 			MsgBox("Map file created", MsgBoxStyle.Information)
 		Catch eFile As IO.IOException
-			MsgBox("Unable to create options file " & txtMapFileName.Text & vbCrLf & _
+			MsgBox("Unable to create map file " & txtMapFileName.Text & vbCrLf & _
 			eFile.Message)
 		End Try
 	End Sub
@@ -289,10 +289,12 @@ End Structure
 			If .SelectedIndex > 0 Then
 				j = .SelectedIndex
 				str = VB6.GetItemString(lstDestOrder, .SelectedIndex)
+				Dim Ticked As Boolean = .GetItemChecked(j)
 				.Items.RemoveAt(.SelectedIndex)
 				' j keeps the index taken before RemoveAt, because removing the item changes
 				' SelectedIndex.
 				.Items.Insert(j - 1, str)
+				.SetItemChecked(j - 1, Ticked)
 				.SelectedIndex = j - 1
 			End If
 		End With
@@ -304,8 +306,10 @@ End Structure
 			If (.SelectedIndex < .Items.Count - 1) And (.SelectedIndex <> -1) Then
 				j = .SelectedIndex
 				str = VB6.GetItemString(lstDestOrder, .SelectedIndex)
+				Dim Ticked As Boolean = .GetItemChecked(j)
 				.Items.RemoveAt(.SelectedIndex)
 				.Items.Insert(j + 1, str)
+				.SetItemChecked(j + 1, Ticked)
 				.SelectedIndex = j + 1
 			End If
 		End With
