@@ -190,7 +190,7 @@ End Structure
 		If Not rsSourceNames Is Nothing Then
 			If rsSourceNames.State = ObjectStateEnum.adStateOpen Then
 				rsSourceNames.Close()
-				rsMap = Nothing
+				rsSourceNames = Nothing
 			End If
 		End If
 		rsSourceNames = New ADODB.Recordset
@@ -215,6 +215,7 @@ End Structure
                     ' text is converted to Integer.
                     cboKFIScreen.Items.Add(New KFIScreen(Screens(0), Screens(1)))
                 Loop
+                .Close()
             End With
         Else
             MsgBox("The KFI Screens file, " & KFIScreensFile & " does not exist or cannot be accessed", MsgBoxStyle.Critical)
@@ -239,6 +240,7 @@ End Structure
 						cboActions.Items.Add(Actions(i))
 					Next 
 				Loop 
+				.Close()
 			End With
         Else
             MsgBox("The actions.txt file does not exist or cannot be accessed", MsgBoxStyle.Critical)
@@ -267,6 +269,7 @@ End Structure
 					' before the space is what cmdMake writes as sourcecol.
 					lstSourceNames.Items.Add(CStr(i + 1) & " " & SourceFields(i))
 				Next i
+				.Close()
 			End With
         Else
             MsgBox("The source file does not exist or cannot be accessed", MsgBoxStyle.Critical)
@@ -363,6 +366,7 @@ End Structure
                         Next
                     End If
                 Next b
+                .Close()
             End With
         Else
             MsgBox("The options file does not exist or cannot be accessed", MsgBoxStyle.Critical)
@@ -397,6 +401,7 @@ End Structure
                     End If
 
                 Loop
+                .Close()
             End With
         Else
             MsgBox("The options file does not exist or cannot be accessed", MsgBoxStyle.Critical)
@@ -427,6 +432,7 @@ End Structure
                     Next j
                     rsMap.Update()
                 Loop
+                .Close()
             End With
         Else
             MsgBox("The Map file does not exist or cannot be accessed", MsgBoxStyle.Critical)
@@ -517,9 +523,9 @@ End Structure
         Dim cmd As String
         ' The options switch is left out when no file exists at that path.
         If txtOptionsFilename.Text <> "" And FSO.FileExists(txtOptionsFilename.Text) Then
-            cmd = My.Settings.CSVMakerLocation & "\CSVMaker.exe /<map>=" & txtMapFileName.Text & " /<source>=" & txtSourceFileName.Text & "  /<dest>=" & txtDestFilename.Text & " /<options>=" & txtOptionsFilename.Text & " /<delimiter>=" & My.Settings.SourceDelimiter
+            cmd = """" & My.Settings.CSVMakerLocation & "\CSVMaker.exe"" ""/<map>=" & txtMapFileName.Text & """ ""/<source>=" & txtSourceFileName.Text & """  ""/<dest>=" & txtDestFilename.Text & """ ""/<options>=" & txtOptionsFilename.Text & """ ""/<delimiter>=" & My.Settings.SourceDelimiter & """"
         Else
-            cmd = My.Settings.CSVMakerLocation & "\CSVMaker.exe /<map>=" & txtMapFileName.Text & " /<source>=" & txtSourceFileName.Text & "  /<dest>=" & txtDestFilename.Text & " /<delimiter>=" & My.Settings.SourceDelimiter
+            cmd = """" & My.Settings.CSVMakerLocation & "\CSVMaker.exe"" ""/<map>=" & txtMapFileName.Text & """ ""/<source>=" & txtSourceFileName.Text & """  ""/<dest>=" & txtDestFilename.Text & """ ""/<delimiter>=" & My.Settings.SourceDelimiter & """"
         End If
 
         Try

@@ -78,6 +78,10 @@ Public Class MappingTests
         Assert.Equal({"1 Name", "2 Amount", "Action Upper"}, Items(Form.lstDestOrder))
         Assert.Equal({1}, Ticked())
         Assert.Equal(Folder, Settings.MapFolder)
+        Using Boxes As New MessageBoxes(DialogResult.OK)
+            Form.cmdMake.PerformClick()
+            Assert.Equal({"Map file created"}, Boxes.Texts)
+        End Using
 
         Using Boxes As New MessageBoxes(DialogResult.Yes)
             Accept(Form.SaveFileDialogMap, IO.Path.Combine(Folder, "new.map"))

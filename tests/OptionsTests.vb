@@ -29,8 +29,9 @@ Public Class OptionsTests
         Assert.Equal("Purchase Invoice", Form.cboKFIScreen.Text)
         Assert.Equal(Folder, Settings.OptionsFolder)
 
-        Form.txtOptionsFilename.Text = IO.Path.Combine(Folder, "missing", "people.opt")
         Using Boxes As New MessageBoxes(DialogResult.OK)
+            Form.cmdSaveOpts.PerformClick()
+            Form.txtOptionsFilename.Text = IO.Path.Combine(Folder, "missing", "people.opt")
             Form.cmdSaveOpts.PerformClick()
             Assert.StartsWith("Unable to create options file " & Form.txtOptionsFilename.Text, Boxes.Texts.Single())
         End Using

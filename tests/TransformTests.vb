@@ -11,7 +11,7 @@ Public Class TransformTests
         Using New MessageBoxes(DialogResult.OK)
             Form.cmdMake.PerformClick()
         End Using
-        Dim Destination As String = IO.Path.Combine(Folder, "out.csv")
+        Dim Destination As String = IO.Path.Combine(Folder, "out file.csv")
         Accept(Form.SaveFileDialogDest, Destination)
         Form.cmdTransform.PerformClick()
         For Wait As Integer = 1 To 300

@@ -6,11 +6,10 @@ Imports System.Text.RegularExpressions
 Module CSVMaker
 
     Sub Main()
-        ' Switches come as /<name>=value, and a value may hold "/" as paths do here.
-        Dim Parts() As String = Regex.Split(Command(), "\s*/<(\w+)>=")
+        ' Each argument is a switch, /<name>=value.
         Dim Switches As New Dictionary(Of String, String)(StringComparer.OrdinalIgnoreCase)
-        For i As Integer = 1 To Parts.Length - 2 Step 2
-            Switches(Parts(i)) = Parts(i + 1)
+        For Each Switch As Match In Environment.GetCommandLineArgs().Skip(1).Select(Function(Argument) Regex.Match(Argument, "^/<(\w+)>=(.*)$", RegexOptions.Singleline))
+            Switches(Switch.Groups(1).Value) = Switch.Groups(2).Value
         Next
         ' Map lines are sourcecol,destcol,action,wrap after one header line.
         Dim Entries = IO.File.ReadAllLines(Switches("map")).Skip(1).Where(Function(Line) Line <> "") _

@@ -17,20 +17,20 @@ Namespace Scripting
         End Function
 
         Public Function OpenTextFile(ByVal FileName As String, Optional ByVal IOMode As IOMode = IOMode.ForReading) As TextStream
-            Return New TextStream(System.IO.File.ReadAllText(FileName))
+            Return New TextStream(New System.IO.StreamReader(FileName))
         End Function
 
     End Class
 
     ''' <summary>
-    ''' The file's text is read whole when it is opened, so no handle stays open on the file.
+    ''' The file stays open, and can't be written, until Close.
     ''' </summary>
     Public Class TextStream
 
-        Private ReadOnly Reader As System.IO.StringReader
+        Private ReadOnly Reader As System.IO.StreamReader
 
-        Public Sub New(ByVal Text As String)
-            Reader = New System.IO.StringReader(Text)
+        Public Sub New(ByVal Reader As System.IO.StreamReader)
+            Me.Reader = Reader
         End Sub
 
         Public ReadOnly Property AtEndOfStream() As Boolean
@@ -49,6 +49,10 @@ Namespace Scripting
 
         Public Sub SkipLine()
             Reader.ReadLine()
+        End Sub
+
+        Public Sub Close()
+            Reader.Close()
         End Sub
 
     End Class
