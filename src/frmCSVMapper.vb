@@ -112,7 +112,7 @@ End Structure
 	Private Sub cmdMake_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdMake.Click, SaveThisCSVMapFileToolStripMenuItem.Click
 		Dim MapFile As System.IO.StreamWriter
 		Dim i As Short
-		Dim intComma As Short
+		Dim intSpace As Short
 		Dim mapline As String
 		Try
 			' False overwrites an existing map file, and only IOException is caught.
@@ -124,17 +124,17 @@ End Structure
 			For i = 0 To lstDestOrder.Items.Count - 1
 				' The first space separates the prefix from the rest, and every entry added by
 				' cmdAdd or cmdAddAction contains one.
-				intComma = InStr(1, VB6.GetItemString(lstDestOrder, i), " ")
-				If Mid(VB6.GetItemString(lstDestOrder, i), 1, intComma - 1) = "Action" Then
+				intSpace = InStr(1, VB6.GetItemString(lstDestOrder, i), " ")
+				If Mid(VB6.GetItemString(lstDestOrder, i), 1, intSpace - 1) = "Action" Then
 					' Action rows write source column 0 and the text after "Action ". For example,
 					' "Action Total" ticked in row 2 gives "0,2,Total,True". The length is
 					' Len(Trim(item)) - 7 because the prefix and its space take 7 characters.
-					mapline = "0," & i + 1 & "," & Mid(VB6.GetItemString(lstDestOrder, i), intComma + 1, Len(Trim(VB6.GetItemString(lstDestOrder, i))) - intComma) & "," & lstDestOrder.GetItemChecked(i)
+					mapline = "0," & i + 1 & "," & Mid(VB6.GetItemString(lstDestOrder, i), intSpace + 1, Len(Trim(VB6.GetItemString(lstDestOrder, i))) - intSpace) & "," & lstDestOrder.GetItemChecked(i)
 				Else
 					' Source rows start with the 1-based column number that LoadSourceFieldNames
 					' put before the first space, so "3 Amount" in the first row writes
 					' "3,1,0,False". BuildMap subtracts 1 from that number to find the list entry.
-					mapline = Mid(VB6.GetItemString(lstDestOrder, i), 1, intComma - 1) & "," & i + 1 & ",0," & lstDestOrder.GetItemChecked(i)
+					mapline = Mid(VB6.GetItemString(lstDestOrder, i), 1, intSpace - 1) & "," & i + 1 & ",0," & lstDestOrder.GetItemChecked(i)
 				End If
 				MapFile.WriteLine(mapline)
 			Next i
@@ -204,16 +204,16 @@ End Structure
 	
 	Private Sub LoadKFIScreens()
         KFIScreensFile = My.Settings.AppLocation & "\KFIScreens.csv"
-		Dim KFIScreens As Object
+		Dim ScreenLine As Object
 		cboKFIScreen.Items.Clear()
 		If FSO.FileExists(KFIScreensFile) Then
 			With FSO.OpenTextFile(KFIScreensFile, ForReading)
 				Do Until .AtEndOfStream
-                    KFIScreens = .ReadLine
-                    Dim Screens As Object = Split(KFIScreens, ",")
+                    ScreenLine = .ReadLine
+                    Dim ScreenFields As Object = Split(ScreenLine, ",")
                     ' Each line needs at least an ID and a name separated by a comma, and the ID
                     ' text is converted to Integer.
-                    cboKFIScreen.Items.Add(New KFIScreen(Screens(0), Screens(1)))
+                    cboKFIScreen.Items.Add(New KFIScreen(ScreenFields(0), ScreenFields(1)))
                 Loop
                 .Close()
             End With
@@ -226,14 +226,14 @@ End Structure
 	Private Sub LoadActions()
 		Dim i As Short
 		Dim Actions As Object
-		Dim action As Object
+		Dim ActionLine As Object
 		cboActions.Items.Clear()
 		cboActions.Items.Add("<SKIP FIELD>")
 		If FSO.FileExists(ActionsFile) Then
 			With FSO.OpenTextFile(ActionsFile, ForReading)
 				Do Until .AtEndOfStream
-					action = .ReadLine
-					Actions = Split(action, ",")
+					ActionLine = .ReadLine
+					Actions = Split(ActionLine, ",")
 					' A line may hold several comma-separated actions, each becoming its own
 					' entry, so an action name cannot contain a comma.
 					For i = 0 To UBound(Actions)
@@ -415,20 +415,20 @@ End Structure
         Call InitMapping()
         If FSO.FileExists(txtMapFileName.Text) Then
             With FSO.OpenTextFile(txtMapFileName.Text, ForReading)
+                Dim MapFields As Object
                 Dim MapLine As Object
-                Dim MapLineS As Object
                 Dim j As Short
                 .SkipLine()
                 Do Until .AtEndOfStream
-                    MapLineS = .ReadLine
-                    MapLine = Split(MapLineS, ",")
+                    MapLine = .ReadLine
+                    MapFields = Split(MapLine, ",")
                     rsMap.AddNew()
-                    For j = 0 To UBound(MapLine)
+                    For j = 0 To UBound(MapFields)
                         ' Values are stored by position, so the map file's column order, this
                         ' header and the field order in InitMapping must agree. With Option Strict
                         ' Off the text, including "True" and "False", is converted to the field
                         ' types.
-                        rsMap.Fields(j).Value = MapLine(j)
+                        rsMap.Fields(j).Value = MapFields(j)
                     Next j
                     rsMap.Update()
                 Loop
@@ -550,18 +550,18 @@ End Structure
         End With
     End Sub
 
-    Private Sub cmdSaveOpts_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdSaveOpts.Click
-        Dim opcs As System.IO.StreamWriter
+    Private Sub cmdSaveOpts_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdSaveOpts.Click
+        Dim OptionsFile As System.IO.StreamWriter
         Dim optstr As String
         Try
-            opcs = New System.IO.StreamWriter(txtOptionsFilename.Text, False)
+            OptionsFile = New System.IO.StreamWriter(txtOptionsFilename.Text, False)
         Catch eFile As IO.IOException
             MsgBox("Unable to create options file " & txtOptionsFilename.Text & vbCrLf & eFile.Message)
             Exit Sub
         End Try
 
         optstr = ""
-        With opcs
+        With OptionsFile
             ' loadoptions parses this format, so the angle brackets and the "=" and "#" markers
             ' must stay in step with it.
             optstr = optstr & "<Speed=" & ProcessSpeed.Value & ">"
