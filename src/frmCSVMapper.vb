@@ -1,10 +1,10 @@
 Option Strict Off
 Option Explicit On
 
-Imports scripting
+Imports Scripting
 Imports Scripting.IOMode
 Imports Scripting.Tristate
-Imports adodb
+Imports ADODB
 Imports VB6 = Microsoft.VisualBasic.Compatibility.VB6
 
 ''' <summary>
@@ -75,7 +75,7 @@ End Structure
 		' The same source column can be added more than once, and each copy becomes its own output
 		' column.
 		If lstSourceNames.Items.Count() > 0 And lstSourceNames.SelectedIndex >= 0 Then
-			lstDestOrder.Items.Add((lstSourceNames.Text))
+			lstDestOrder.Items.Add(lstSourceNames.Text)
 		End If
 
 	End Sub
@@ -90,7 +90,7 @@ End Structure
 	End Sub
 	Private Sub cmdAddAction_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdAddAction.Click
 		' cmdMake and BuildMap use the "Action " prefix to tell action rows from source rows.
-		lstDestOrder.Items.Add(("Action " & cboActions.Text))
+		lstDestOrder.Items.Add("Action " & cboActions.Text)
 	End Sub
 	Private Sub cmdChooseDest_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdChooseDest.Click
 		With SaveFileDialogDest
@@ -147,7 +147,7 @@ End Structure
 	End Sub
 	Private Sub cmdRemove_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdRemove.Click
 		If lstDestOrder.Items.Count() > 0 And lstDestOrder.SelectedIndex >= 0 Then
-			lstDestOrder.Items.RemoveAt((lstDestOrder.SelectedIndex))
+			lstDestOrder.Items.RemoveAt(lstDestOrder.SelectedIndex)
 		End If
 	End Sub
 	Private Sub frmKFIMapper_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
@@ -252,7 +252,7 @@ End Structure
 		Dim SourceFields As Object
 		Dim SourceFieldLine As String
 		lstSourceNames.Items.Clear()
-		If FSO.FileExists((txtSourceFileName.Text)) Then
+		If FSO.FileExists(txtSourceFileName.Text) Then
 			Call InitSource()
 			With FSO.OpenTextFile(txtSourceFileName.Text, ForReading)
 				' Only the first line is read, and it is taken as the header of column names.
@@ -356,12 +356,11 @@ End Structure
                         ' read is "12".
                         Start = InStr(1, Options(b), "#")
                         dStr = Mid(Options(b), Start + 1, Finish - Start + 1)
-                        For Each item As KFIScreen In cboKFIScreen.Items
-                            Dim SelectedScreen As KFIScreen = item
+                        For Each SelectedScreen As KFIScreen In cboKFIScreen.Items
                             ' Screens are matched by ID text, and the name is set as Text so the
                             ' drop-down list selects that entry.
-                            If SelectedScreen.ScreenID.ToString = dStr.ToString Then
-                                cboKFIScreen.Text = SelectedScreen.ScreenName.ToString
+                            If SelectedScreen.ScreenID.ToString = dStr Then
+                                cboKFIScreen.Text = SelectedScreen.ScreenName
                             End If
                         Next
                     End If
@@ -380,13 +379,11 @@ End Structure
                 Dim infoline As String
                 Dim Start As Short
                 Dim Finish As Short
-                Dim Option_EndAngle As Short
                 chkMin.CheckState = System.Windows.Forms.CheckState.Unchecked
                 Do Until .AtEndOfStream
                     infoline = .ReadLine
                     Start = InStr(1, infoline, "=")
                     Finish = InStr(1, infoline, ">")
-                    Option_EndAngle = InStr(1, infoline, " ")
 
                     If InStr(1, infoline, "<Minimize>") > 0 Then
                         chkMin.CheckState = System.Windows.Forms.CheckState.Checked
@@ -410,7 +407,6 @@ End Structure
     End Sub
 	
 	Private Sub BuildMap()
-        Dim i As Short
         ' Rebuilding the recordset drops rows from any earlier load, so lines are not added twice.
         Call InitMapping()
         If FSO.FileExists(txtMapFileName.Text) Then
@@ -453,14 +449,13 @@ End Structure
                     Else
                         ' SourceCol is 1-based, so lstSourceNames must already hold the columns of
                         ' the matching source file, or the index falls outside the list.
-                        DestFieldname = Microsoft.VisualBasic.Compatibility.VB6.GetItemString(lstSourceNames, rsMap.Fields("SourceCol").Value - 1)
+                        DestFieldname = VB6.GetItemString(lstSourceNames, rsMap.Fields("SourceCol").Value - 1)
                         lstDestOrder.Items.Add(DestFieldname)
                         If rsMap.Fields("Wrap").Value = True Then
                             lstDestOrder.SetItemChecked(lstDestOrder.Items.Count() - 1, True)
                         End If
                     End If
                     .MoveNext()
-                    i = i + 1
                 Loop
             End With
         End If
@@ -473,7 +468,7 @@ End Structure
     Private Sub SaveFileDialogMap_FileOk(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles SaveFileDialogMap.FileOk
         If IO.File.Exists(SaveFileDialogMap.FileName) Then
             txtMapFileName.Text = SaveFileDialogMap.FileName
-            My.Settings.MapFolder = IO.Path.GetDirectoryName((SaveFileDialogMap.FileName))
+            My.Settings.MapFolder = IO.Path.GetDirectoryName(SaveFileDialogMap.FileName)
             If MsgBox("Do you want to load the mapping from this file ? ", MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
                 Call BuildMap()
             End If
@@ -482,13 +477,13 @@ End Structure
 
     Private Sub SaveFileDialogDest_FileOk(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles SaveFileDialogDest.FileOk
         txtDestFilename.Text = SaveFileDialogDest.FileName
-        My.Settings.DestFolder = IO.Path.GetDirectoryName((SaveFileDialogDest.FileName))
+        My.Settings.DestFolder = IO.Path.GetDirectoryName(SaveFileDialogDest.FileName)
     End Sub
 
     Private Sub OpenFileDialogSource_FileOk(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles OpenFileDialogSource.FileOk
         If IO.File.Exists(OpenFileDialogSource.FileName) Then
             txtSourceFileName.Text = OpenFileDialogSource.FileName
-            My.Settings.SourceFolder = IO.Path.GetDirectoryName((OpenFileDialogSource.FileName))
+            My.Settings.SourceFolder = IO.Path.GetDirectoryName(OpenFileDialogSource.FileName)
             Call LoadSourceFieldNames()
         End If
     End Sub
@@ -499,7 +494,7 @@ End Structure
             If MsgBox("Do you want to load the options from this file ? ", MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
                 Call loadoptions()
             End If
-            My.Settings.OptionsFolder = IO.Path.GetDirectoryName((OpenFileDialogOptions.FileName))
+            My.Settings.OptionsFolder = IO.Path.GetDirectoryName(OpenFileDialogOptions.FileName)
         End If
     End Sub
     Private Sub ExitToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExitToolStripMenuItem.Click
