@@ -156,9 +156,9 @@ End Structure
 		If GetBoolArg("Attache") Then
 			Call LoadKFIScreens()
 		Else
-			' Index 1 is the KFI Options page, so when GetBoolArg("Attache") is false the screen
-			' list and options controls cannot be reached.
-			TabControl1.Controls.Remove(TabControl1.TabPages(1))
+			' Without the KFI Options page, when GetBoolArg("Attache") is false, the screen list and
+			' options controls cannot be reached.
+			TabControl1.Controls.Remove(KFIOptions)
 		End If
 		Call InitSource()
 		Call InitMapping()
@@ -441,7 +441,7 @@ End Structure
                 Dim DestFieldname As String
                 Do Until .EOF
                     ' SourceCol 0 marks an action row, as cmdMake writes it.
-                    If rsMap.Fields(0).Value = 0 Then
+                    If rsMap.Fields("SourceCol").Value = 0 Then
                         lstDestOrder.Items.Add("Action " & rsMap.Fields("Action").Value)
                         If rsMap.Fields("Wrap").Value = True Then
                             lstDestOrder.SetItemChecked(lstDestOrder.Items.Count() - 1, True)
